@@ -11,6 +11,7 @@ Public Class Form1
     Private Sub Form1_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
 
         ' This ends the whole application, not only this form.
+        RemoveHandler MyBase.Closing, AddressOf Form1_Closing
         Application.Exit()
 
     End Sub
