@@ -81,32 +81,29 @@ Public Class Form1Tests
         form.Dispose()
     End Sub
 
+    ' Fills in the voyage as its user does and presses "Calculate Journey Time".
+    Private Shared Function JourneyTime(form As Form, portA As String, portB As String, ship As String, crew As String, sails As String, hammocks As String) As String
+        Choose(form, "PortASelect", portA, "PortBSelect")
+        Choose(form, "PortBSelect", portB, "ShipSelect")
+        Choose(form, "ShipSelect", ship, "CrewQty")
+        form.Controls("CrewQty").Text = crew
+        Choose(form, "SailsNo", sails, "HammocksNo")
+        Choose(form, "HammocksNo", hammocks, "Button1")
+        Press(form, "Button1")
+        Return form.Controls("JourneyTimeOut").Text
+    End Function
+
     <Fact>
     Public Sub CalculateShowsTheJourneyTimeWithHoursPastADay()
         Dim form = ShowForm1()
-        Choose(form, "PortASelect", "Kanoni", "PortBSelect")
-        Choose(form, "PortBSelect", "Baramas", "ShipSelect")
-        Choose(form, "ShipSelect", "Cutter", "CrewQty")
-        form.Controls("CrewQty").Text = "25"
-        Choose(form, "SailsNo", "10", "HammocksNo")
-        Choose(form, "HammocksNo", "5", "Button1")
-        Press(form, "Button1")
-        Assert.Equal("Kanoni to Baramas is: 00:15:01", form.Controls("JourneyTimeOut").Text)
-
-        Choose(form, "PortBSelect", "Akrotiri", "ShipSelect")
-        Choose(form, "ShipSelect", "Trade Galleon", "CrewQty")
-        form.Controls("CrewQty").Text = "0"
-        Choose(form, "SailsNo", "0", "HammocksNo")
-        Choose(form, "HammocksNo", "0", "Button1")
-        Press(form, "Button1")
-        Assert.Equal("Kanoni to Akrotiri is: 34:03:20", form.Controls("JourneyTimeOut").Text)
+        Assert.Equal("Kanoni to Baramas is: 00:15:01", JourneyTime(form, "Kanoni", "Baramas", "Cutter", "25", "10", "5"))
+        Assert.Equal("Kanoni to Akrotiri is: 34:03:20", JourneyTime(form, "Kanoni", "Akrotiri", "Trade Galleon", "0", "0", "0"))
         form.Dispose()
     End Sub
 
     <Fact>
     Public Sub CalculateRefusesWhatItCannotSail()
         Dim form = ShowForm1()
-        Dim journeyTime = form.Controls("JourneyTimeOut")
         Assert.Equal("Please Select 2 Different Ports to Calculate Journey Time", MessageOf(Sub() Press(form, "Button1")))
 
         Choose(form, "PortASelect", "Kanoni", "PortBSelect")
@@ -120,7 +117,7 @@ Public Class Form1Tests
         Choose(form, "ShipSelect", "Cutter", "Button1")
         Assert.Equal("Crew Exceedes Max Allowed Crew For This ship", MessageOf(Sub() Press(form, "Button1")))
         Assert.Equal("0", form.Controls("CrewQty").Text)
-        Assert.Equal("", journeyTime.Text)
+        Assert.Equal("", form.Controls("JourneyTimeOut").Text)
         form.Dispose()
     End Sub
 
