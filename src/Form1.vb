@@ -28,7 +28,7 @@ Public Class Form1
 
     Private Sub CrewCheck() Handles CrewQty.LostFocus
 
-        If CrewQty.Text = "" Then
+        If Not IsNumeric(CrewQty.Text) OrElse CrewQty.Text < 0 Then
             MsgBox("Please Enter A Crew Amount")
             CrewQty.Text = "0"
             CrewQty.Focus()

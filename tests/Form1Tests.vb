@@ -132,6 +132,11 @@ Public Class Form1Tests
         Assert.Equal("0", crew.Text)
 
         crew.Focus()
+        crew.Text = "abc"
+        Assert.Equal("Please Enter A Crew Amount", MessageOf(Sub() form.Controls("Button2").Focus()))
+        Assert.Equal("0", crew.Text)
+
+        crew.Focus()
         crew.Text = "26"
         Assert.Equal("Please Enter A Crew Amount No Greater, than Max Crew Aloud For Ship Selected", MessageOf(Sub() form.Controls("Button2").Focus()))
         Assert.Equal("0", crew.Text)
