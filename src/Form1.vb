@@ -76,13 +76,9 @@ Public Class Form1
     Sub DistanceCalculate()
 
         Dim Speed As Integer = 10
-        Dim PortATxt As String
-        PortATxt = PortASelect.Text
-        Dim PortBTxt As String
-        PortBTxt = PortBSelect.Text
         Dim TotalDistance, PortADist_X, PortBDist_X, PortADist_Y, PortBDist_Y, DiffX, DiffY As Integer
 
-        Select Case PortATxt
+        Select Case PortASelect.Text
 
             Case "Kanoni"
                 PortADist_X = 47
@@ -170,7 +166,7 @@ Public Class Form1
 
         End Select
 
-        Select Case PortBTxt
+        Select Case PortBSelect.Text
 
             Case "Kanoni"
                 PortBDist_X = 47
@@ -269,9 +265,7 @@ Public Class Form1
     End Sub
 
     Sub ShipTypeCalculate()
-        Dim ShipTypeTxt As String
-        ShipTypeTxt = ShipSelect.Text
-        Select Case ShipTypeTxt
+        Select Case ShipSelect.Text
             Case "Howker"
                 ShipSpeed = 21
                 MaxCrew = 30
